@@ -1,0 +1,3 @@
+Public Class tracert
+
+End Class
