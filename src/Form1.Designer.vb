@@ -27,6 +27,9 @@ Partial Class Form1
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SaveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PasteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TraceRouteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.toolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TextBox1 = New System.Windows.Forms.TextBox
@@ -82,7 +85,8 @@ Partial Class Form1
         '
         'FileToolStripMenuItem
         '
-        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveToolStripMenuItem, Me.toolStripSeparator1, Me.ExitToolStripMenuItem})
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveToolStripMenuItem, Me.PasteToolStripMenuItem, Me.TraceRouteToolStripMenuItem, Me.AboutToolStripMenuItem, Me.toolStripSeparator1, Me.ExitToolStripMenuItem})
+        Me.FileToolStripMenuItem.AutoSize = False
         Me.FileToolStripMenuItem.ForeColor = System.Drawing.Color.Lime
         Me.FileToolStripMenuItem.ImageTransparentColor = System.Drawing.Color.Lime
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
@@ -98,6 +102,27 @@ Partial Class Form1
         Me.SaveToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
         Me.SaveToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
         Me.SaveToolStripMenuItem.Text = "&Save to txt"
+        '
+        'PasteToolStripMenuItem
+        '
+        Me.PasteToolStripMenuItem.BackColor = System.Drawing.Color.Lime
+        Me.PasteToolStripMenuItem.Name = "PasteToolStripMenuItem"
+        Me.PasteToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
+        Me.PasteToolStripMenuItem.Text = "&Paste"
+        '
+        'TraceRouteToolStripMenuItem
+        '
+        Me.TraceRouteToolStripMenuItem.BackColor = System.Drawing.Color.Lime
+        Me.TraceRouteToolStripMenuItem.Name = "TraceRouteToolStripMenuItem"
+        Me.TraceRouteToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
+        Me.TraceRouteToolStripMenuItem.Text = "&Trace Route"
+        '
+        'AboutToolStripMenuItem
+        '
+        Me.AboutToolStripMenuItem.BackColor = System.Drawing.Color.Lime
+        Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
+        Me.AboutToolStripMenuItem.Size = New System.Drawing.Size(168, 22)
+        Me.AboutToolStripMenuItem.Text = "&About"
         '
         'toolStripSeparator1
         '
@@ -513,6 +538,9 @@ Partial Class Form1
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PasteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TraceRouteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents toolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox

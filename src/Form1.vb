@@ -211,7 +211,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PasteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripMenuItem.Click
         'Paste
         TextBox1.Text = Clipboard.GetText()
     End Sub
@@ -221,7 +221,7 @@ Public Class Form1
     End Sub
 
     'Menu Strip > Trace Route
-    Private Sub TraceRouteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TraceRouteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TraceRouteToolStripMenuItem.Click
 
         Dim RT As Process = New Process()
         ' UseShellExecute must be False for RedirectStandardOutput to work.
@@ -249,7 +249,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         ab1.Show()
     End Sub
 
