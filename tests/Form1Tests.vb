@@ -21,10 +21,7 @@ Public Class Form1Tests
             f.TextBox1.Text = ""
             f.Country.Text = "kept"
             Dim message As String = Nothing
-            Answer("MessageBoxForm", Sub(box)
-                                         message = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
-                                         box.Close()
-                                     End Sub)
+            CloseNextMessageBox(Sub(text) message = text)
             f.Button1.PerformClick()
             Assert.Equal("Please, insert an IP address", message)
             Assert.False(f.InfoCollector.Enabled)
@@ -81,10 +78,7 @@ Public Class Form1Tests
             Using f As New GarleVia.Form1()
                 f.Show()
                 Dim message As String = Nothing
-                Answer("MessageBoxForm", Sub(box)
-                                             message = CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
-                                             box.Close()
-                                         End Sub)
+                CloseNextMessageBox(Sub(text) message = text)
                 f.TraceRouteToolStripMenuItem.PerformClick()
                 Assert.Matches("^.+\. Error Detected\.$", message)
                 Application.OpenForms.OfType(Of GarleVia.tracert)().Single().Close()

@@ -28,4 +28,12 @@ Module Ui
         timer.Start()
     End Sub
 
+    ' Closes the next message box and hands on its text.
+    Sub CloseNextMessageBox(ByVal shown As Action(Of String))
+        Answer("MessageBoxForm", Sub(box)
+                                     shown(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)))
+                                     box.Close()
+                                 End Sub)
+    End Sub
+
 End Module
