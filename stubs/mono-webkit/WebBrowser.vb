@@ -71,17 +71,19 @@ Public Class Engine
         Return New ReturnMessage(result, Nothing, 0, c.LogicalCallContext, c)
     End Function
 
-    ' Loads the page; one that cannot be fetched gives an empty document, as a browser shows an error page.
+    ' Loads the page in the background, as an engine does, and reports it loaded on the caller's
+    ' thread; one that cannot be fetched gives an empty document, as a browser shows an error page.
     Private Sub Go(ByVal address As String)
         url = address
-        page = New HtmlDocument()
-        Try
-            Using client As New Net.WebClient With {.Encoding = Text.Encoding.UTF8}
-                page.LoadHtml(client.DownloadString(address))
-            End Using
-        Catch ex As Net.WebException
-        End Try
-        If events.ContainsKey("LoadFinished") Then events("LoadFinished").DynamicInvoke(GetTransparentProxy(), New LoadFinishedEventArgs(address))
+        Dim client As New Net.WebClient With {.Encoding = Text.Encoding.UTF8}
+        AddHandler client.DownloadStringCompleted,
+            Sub(sender, e)
+                client.Dispose()
+                page = New HtmlDocument()
+                If e.Error Is Nothing Then page.LoadHtml(e.Result)
+                If events.ContainsKey("LoadFinished") Then events("LoadFinished").DynamicInvoke(GetTransparentProxy(), New LoadFinishedEventArgs(address))
+            End Sub
+        client.DownloadStringAsync(New Uri(address))
     End Sub
 
     Public Property TypeName As String Implements IRemotingTypeInfo.TypeName
