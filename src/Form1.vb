@@ -82,7 +82,7 @@ Public Class Form1
             Dim sURI As String = "http://www.geobytes.com/IpLocator.htm?GetLocation&IpAddress=" & TextBox1.Text
 
             WebBrowser1.Navigate(sURI)
-            ' Starts the one-second wait before the page fields are read. See InfoCollector_Tick.
+            ' Starts the timer that reads the page fields once the page has loaded. See InfoCollector_Tick.
             InfoCollector.Start()
             ' IP shows the typed text right away, before any page data arrives.
             IP.Text = TextBox1.Text
@@ -94,6 +94,9 @@ Public Class Form1
 
     'Find the Input Fields and Grab their Text
     Private Sub InfoCollector_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles InfoCollector.Tick
+
+        ' A page still loading is read on a later tick.
+        If WebBrowser1.IsBusy Then Return
 
         ' The values come from input elements on the loaded page, matched by their exact name
         ' attribute. If an expected name is missing, its label keeps the value from the previous
@@ -245,6 +248,8 @@ Public Class Form1
         Catch Ex As System.ComponentModel.Win32Exception
             ' Raised when tracert cannot be started.
             MsgBox(Ex.Message & ". Error Detected.")
+        Finally
+            RT.Dispose()
         End Try
 
     End Sub

@@ -11,6 +11,17 @@ Public Class Form1Tests
             Assert.True(WaitFor(Function() Not f.InfoCollector.Enabled))
             Assert.Equal({"United States", "US", "37.751", "-97.822", "Washington D.C.", "American", "North America", "America/Chicago", "False", "United States dollar", "USD"},
                          {f.Country.Text, f.CountryCode.Text, f.La.Text, f.Lo.Text, f.CapitalCity.Text, f.Nationality.Text, f.WorldSection.Text, f.TimeZone.Text, f.IsProxy.Text, f.Currency.Text, f.CurrencyCode.Text})
+            ' A page slower than the timer still fills the labels, with no crash and no stale values.
+            Dim proxy = Net.WebRequest.DefaultWebProxy
+            Net.WebRequest.DefaultWebProxy = New Net.WebProxy(SlowProxy())
+            Try
+                f.TextBox1.Text = "81.2.69.142"
+                f.Button1.PerformClick()
+                Assert.True(WaitFor(Function() Not f.InfoCollector.Enabled))
+                Assert.Equal({"United Kingdom", "GB", "Gamlingay"}, {f.Country.Text, f.CountryCode.Text, f.City.Text})
+            Finally
+                Net.WebRequest.DefaultWebProxy = proxy
+            End Try
         End Using
     End Sub
 

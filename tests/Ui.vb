@@ -36,4 +36,22 @@ Module Ui
                                  End Sub)
     End Sub
 
+    ' The address of a proxy that holds the next request for a second and a half, then hands it on
+    ' to the locator (http_proxy): a page that loads slower than Form1's timer.
+    Function SlowProxy() As String
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim locator As New Uri(Environment.GetEnvironmentVariable("http_proxy"))
+        Threading.Tasks.Task.Run(Sub()
+                                     Using client = listener.AcceptTcpClient()
+                                         listener.Stop()
+                                         Threading.Thread.Sleep(1500)
+                                         Dim upstream As New Net.Sockets.TcpClient(locator.Host, locator.Port)
+                                         Threading.Tasks.Task.Run(Sub() client.GetStream().CopyTo(upstream.GetStream()))
+                                         upstream.GetStream().CopyTo(client.GetStream())
+                                     End Using
+                                 End Sub)
+        Return "http://127.0.0.1:" & CType(listener.LocalEndpoint, Net.IPEndPoint).Port
+    End Function
+
 End Module
