@@ -105,87 +105,55 @@ Public Class Form1
 
         ' If two inputs share a name, the later one in document order sets the label.
         For Each Current As HtmlElement In myInputEnum
-            Dim olditemvalue As String = Current.GetAttribute("name").ToString
+            Dim olditemvalue As String = Current.GetAttribute("name")
             If olditemvalue = "ro-no_bots_pls13" Then
-                Dim rada As String = "x"
-                rada = Current.GetAttribute("Value")
-                Country.Text = rada
+                Country.Text = Current.GetAttribute("Value")
             End If
             If olditemvalue = "ro-no_bots_pls12" Then
-                Dim rada As String = "x"
-                rada = Current.GetAttribute("Value")
-                CountryCode.Text = rada
+                CountryCode.Text = Current.GetAttribute("Value")
             End If
             If olditemvalue = "ro-no_bots_pls14" Then
-                Dim rada As String = "x"
-                rada = Current.GetAttribute("Value")
-                RegionCode.Text = rada
+                RegionCode.Text = Current.GetAttribute("Value")
             End If
             If olditemvalue = "ro-no_bots_pls16" Then
-                Dim rada As String = "x"
-                rada = Current.GetAttribute("Value")
-                CityCode.Text = rada
+                CityCode.Text = Current.GetAttribute("Value")
             End If
             If olditemvalue = "ro-no_bots_pls10" Then
-                Dim rada As String = "x"
-                rada = Current.GetAttribute("Value")
                 ' La and Lo are written to the file together as "La/Lo".
-                La.Text = rada
+                La.Text = Current.GetAttribute("Value")
             End If
             If olditemvalue = "ro-no_bots_pls8" Then
-                Dim rada As String = "x"
-                rada = Current.GetAttribute("Value")
-                CapitalCity.Text = rada
+                CapitalCity.Text = Current.GetAttribute("Value")
             End If
             If olditemvalue = "ro-no_bots_pls7" Then
-                Dim rada As String = "x"
-                rada = Current.GetAttribute("Value")
-                Nationality.Text = rada
+                Nationality.Text = Current.GetAttribute("Value")
             End If
             If olditemvalue = "ro-no_bots_pls4" Then
-                Dim rada As String = "x"
-                rada = Current.GetAttribute("Value")
-                WorldSection.Text = rada
+                WorldSection.Text = Current.GetAttribute("Value")
             End If
             If olditemvalue = "ro-no_bots_pls15" Then
-                Dim rada As String = "x"
-                rada = Current.GetAttribute("Value")
-                Region1.Text = rada
+                Region1.Text = Current.GetAttribute("Value")
             End If
             If olditemvalue = "ro-no_bots_pls17" Then
-                Dim rada As String = "x"
-                rada = Current.GetAttribute("Value")
-                City.Text = rada
+                City.Text = Current.GetAttribute("Value")
             End If
             If olditemvalue = "ro-no_bots_pls19" Then
-                Dim rada As String = "x"
-                rada = Current.GetAttribute("Value")
-                Lo.Text = rada
+                Lo.Text = Current.GetAttribute("Value")
             End If
             If olditemvalue = "ro-no_bots_pls9" Then
-                Dim rada As String = "x"
-                rada = Current.GetAttribute("Value")
-                TimeZone.Text = rada
+                TimeZone.Text = Current.GetAttribute("Value")
             End If
             If olditemvalue = "ro-no_bots_pls3" Then
-                Dim rada As String = "x"
-                rada = Current.GetAttribute("Value")
-                Population.Text = rada
+                Population.Text = Current.GetAttribute("Value")
             End If
             If olditemvalue = "ro-no_bots_pls11" Then
-                Dim rada As String = "x"
-                rada = Current.GetAttribute("Value")
-                IsProxy.Text = rada
+                IsProxy.Text = Current.GetAttribute("Value")
             End If
             If olditemvalue = "ro-no_bots_pls1" Then
-                Dim rada As String = "x"
-                rada = Current.GetAttribute("Value")
-                Currency.Text = rada
+                Currency.Text = Current.GetAttribute("Value")
             End If
             If olditemvalue = "ro-no_bots_pls" Then
-                Dim rada As String = "x"
-                rada = Current.GetAttribute("Value")
-                CurrencyCode.Text = rada
+                CurrencyCode.Text = Current.GetAttribute("Value")
             End If
         Next
 
