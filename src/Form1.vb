@@ -101,59 +101,59 @@ Public Class Form1
         ' The values come from input elements on the loaded page, matched by their exact name
         ' attribute. If an expected name is missing, its label keeps the value from the previous
         ' lookup.
-        Dim myInputEnum As HtmlElementCollection = WebBrowser1.Document.GetElementsByTagName("input")
+        Dim inputs As HtmlElementCollection = WebBrowser1.Document.GetElementsByTagName("input")
 
         ' If two inputs share a name, the later one in document order sets the label.
-        For Each Current As HtmlElement In myInputEnum
-            Dim olditemvalue As String = Current.GetAttribute("name")
-            If olditemvalue = "ro-no_bots_pls13" Then
-                Country.Text = Current.GetAttribute("Value")
+        For Each element As HtmlElement In inputs
+            Dim inputName As String = element.GetAttribute("name")
+            If inputName = "ro-no_bots_pls13" Then
+                Country.Text = element.GetAttribute("Value")
             End If
-            If olditemvalue = "ro-no_bots_pls12" Then
-                CountryCode.Text = Current.GetAttribute("Value")
+            If inputName = "ro-no_bots_pls12" Then
+                CountryCode.Text = element.GetAttribute("Value")
             End If
-            If olditemvalue = "ro-no_bots_pls14" Then
-                RegionCode.Text = Current.GetAttribute("Value")
+            If inputName = "ro-no_bots_pls14" Then
+                RegionCode.Text = element.GetAttribute("Value")
             End If
-            If olditemvalue = "ro-no_bots_pls16" Then
-                CityCode.Text = Current.GetAttribute("Value")
+            If inputName = "ro-no_bots_pls16" Then
+                CityCode.Text = element.GetAttribute("Value")
             End If
-            If olditemvalue = "ro-no_bots_pls10" Then
+            If inputName = "ro-no_bots_pls10" Then
                 ' La and Lo are written to the file together as "La/Lo".
-                La.Text = Current.GetAttribute("Value")
+                La.Text = element.GetAttribute("Value")
             End If
-            If olditemvalue = "ro-no_bots_pls8" Then
-                CapitalCity.Text = Current.GetAttribute("Value")
+            If inputName = "ro-no_bots_pls8" Then
+                CapitalCity.Text = element.GetAttribute("Value")
             End If
-            If olditemvalue = "ro-no_bots_pls7" Then
-                Nationality.Text = Current.GetAttribute("Value")
+            If inputName = "ro-no_bots_pls7" Then
+                Nationality.Text = element.GetAttribute("Value")
             End If
-            If olditemvalue = "ro-no_bots_pls4" Then
-                WorldSection.Text = Current.GetAttribute("Value")
+            If inputName = "ro-no_bots_pls4" Then
+                WorldSection.Text = element.GetAttribute("Value")
             End If
-            If olditemvalue = "ro-no_bots_pls15" Then
-                Region1.Text = Current.GetAttribute("Value")
+            If inputName = "ro-no_bots_pls15" Then
+                Region1.Text = element.GetAttribute("Value")
             End If
-            If olditemvalue = "ro-no_bots_pls17" Then
-                City.Text = Current.GetAttribute("Value")
+            If inputName = "ro-no_bots_pls17" Then
+                City.Text = element.GetAttribute("Value")
             End If
-            If olditemvalue = "ro-no_bots_pls19" Then
-                Lo.Text = Current.GetAttribute("Value")
+            If inputName = "ro-no_bots_pls19" Then
+                Lo.Text = element.GetAttribute("Value")
             End If
-            If olditemvalue = "ro-no_bots_pls9" Then
-                TimeZone.Text = Current.GetAttribute("Value")
+            If inputName = "ro-no_bots_pls9" Then
+                TimeZone.Text = element.GetAttribute("Value")
             End If
-            If olditemvalue = "ro-no_bots_pls3" Then
-                Population.Text = Current.GetAttribute("Value")
+            If inputName = "ro-no_bots_pls3" Then
+                Population.Text = element.GetAttribute("Value")
             End If
-            If olditemvalue = "ro-no_bots_pls11" Then
-                IsProxy.Text = Current.GetAttribute("Value")
+            If inputName = "ro-no_bots_pls11" Then
+                IsProxy.Text = element.GetAttribute("Value")
             End If
-            If olditemvalue = "ro-no_bots_pls1" Then
-                Currency.Text = Current.GetAttribute("Value")
+            If inputName = "ro-no_bots_pls1" Then
+                Currency.Text = element.GetAttribute("Value")
             End If
-            If olditemvalue = "ro-no_bots_pls" Then
-                CurrencyCode.Text = Current.GetAttribute("Value")
+            If inputName = "ro-no_bots_pls" Then
+                CurrencyCode.Text = element.GetAttribute("Value")
             End If
         Next
 
